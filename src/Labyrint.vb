@@ -32,8 +32,8 @@ Public Class Labyrint
     End Structure
 
     ''' <summary>
-    ''' These fields are read once when the form is created. optiesToepassen reads them again after
-    ''' the options change.
+    ''' These fields are read once when the form is created. maakLab reads the sizes again for each
+    ''' new maze, and optiesToepassen the other two after the options change.
     ''' </summary>
     Private fac As Integer = My.Settings.factor
     Private aantX As Integer = My.Settings.kolommen
@@ -306,6 +306,67 @@ Public Class Labyrint
         If mededelingen Then Call Bericht.Bericht_Toon("Veel succes!", 1000, 14)
     End Sub
 
+    'Labyrint aanmaken: alle vakken dicht, dan willekeurig gangen uithakken vanaf de start.
+    Private Sub maakLab()
+        ' The sizes take effect with each new maze, not while one is being played.
+        fac = My.Settings.factor
+        aantX = My.Settings.kolommen
+        aantY = My.Settings.rijen
+        vakkenMaster = New labVak(aantX, aantY) {}
+        For x As Integer = 0 To aantX
+            For y As Integer = 0 To aantY
+                vakkenMaster(x, y) = New labVak(x, y)
+            Next
+        Next
+
+        ' Depth-first walk with vakkenLijstVolgorde as its stack; def marks the cells already
+        ' carved into, and a dead end backs up to the previous cell.
+        Dim Willekeurig As New Random
+        vakkenMaster(0, 0).def = True
+        vakkenLijstVolgorde.Clear()
+        vakkenLijstVolgorde.Add(New Point(0, 0))
+        Do While vakkenLijstVolgorde.Count > 0
+            Dim kolom As Integer = vakkenLijstVolgorde.Last.X
+            Dim rij As Integer = vakkenLijstVolgorde.Last.Y
+            'Onbezochte buren: 0 = N, 1 = O, 2 = Z, 3 = W.
+            Dim buren As New List(Of Integer)
+            If rij > 0 AndAlso Not vakkenMaster(kolom, rij - 1).def Then buren.Add(0)
+            If kolom < aantX AndAlso Not vakkenMaster(kolom + 1, rij).def Then buren.Add(1)
+            If rij < aantY AndAlso Not vakkenMaster(kolom, rij + 1).def Then buren.Add(2)
+            If kolom > 0 AndAlso Not vakkenMaster(kolom - 1, rij).def Then buren.Add(3)
+            If buren.Count = 0 Then
+                vakkenLijstVolgorde.RemoveAt(vakkenLijstVolgorde.Count - 1)
+                Continue Do
+            End If
+            ' The wall is opened on both sides of the passage.
+            Select Case buren(Willekeurig.Next(buren.Count))
+                Case 0
+                    vakkenMaster(kolom, rij).muurN = False
+                    rij -= 1
+                    vakkenMaster(kolom, rij).muurZ = False
+                Case 1
+                    vakkenMaster(kolom, rij).muurO = False
+                    kolom += 1
+                    vakkenMaster(kolom, rij).muurW = False
+                Case 2
+                    vakkenMaster(kolom, rij).muurZ = False
+                    rij += 1
+                    vakkenMaster(kolom, rij).muurN = False
+                Case 3
+                    vakkenMaster(kolom, rij).muurW = False
+                    kolom -= 1
+                    vakkenMaster(kolom, rij).muurO = False
+            End Select
+            vakkenMaster(kolom, rij).def = True
+            vakkenLijstVolgorde.Add(New Point(kolom, rij))
+        Loop
+
+        'Terug naar de start; de klok loopt pas bij de eerste pijl.
+        posX = 0
+        posY = 0
+        Klok.Stop()
+    End Sub
+
     'Labyrint zonder bedekking en zonder muren tekenen.
     Private Sub oplossenLab()
         posX = 0
@@ -480,9 +541,6 @@ Public Class Labyrint
 
     'Opties toepassen als er veranderingen zijn.
     Public Sub optiesToepassen()
-        fac = My.Settings.factor
-        aantX = My.Settings.kolommen
-        aantY = My.Settings.rijen
         mededelingen = My.Settings.mededelingen
         geluid = My.Settings.geluid
     End Sub
