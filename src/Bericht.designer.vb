@@ -44,7 +44,7 @@ Partial Class Bericht
         Me.Opacity = 0.0R
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Bericht"
         Me.ResumeLayout(False)
 

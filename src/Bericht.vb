@@ -95,7 +95,9 @@ Public Class Bericht
     End Sub
 
     Private Sub Bericht_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Me.BringToFront()
+        ' Mono raises Shown while the main window is still being shown at the start, so the raise
+        ' waits until that is done.
+        BeginInvoke(New MethodInvoker(AddressOf BringToFront))
     End Sub
 
     ''' <summary>
