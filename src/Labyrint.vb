@@ -67,8 +67,9 @@ Public Class Labyrint
         Dim VakGrafica As BufferedGraphics
         DBuf = New BufferedGraphicsContext
         ' A fresh buffer per paint. Everything is drawn off-screen and Render copies it in one go,
-        ' which avoids flicker.
-        VakGrafica = DBuf.Allocate(e.Graphics, e.ClipRectangle)
+        ' which avoids flicker. The buffer covers the whole drawing: Mono draws a buffer for a
+        ' part of it without moving the origin, which left a copy of the top left corner there.
+        VakGrafica = DBuf.Allocate(e.Graphics, LabTeken.ClientRectangle)
         Dim tekening As Graphics = VakGrafica.Graphics
         'Verklaren
         Dim KleurAchtergrondVakken As Brush = Brushes.DimGray
