@@ -678,7 +678,6 @@ Public Class Labyrint
 
     'Bedekking in- en uitschakelen.
     Private Sub UBedekking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UBedekking.Click
-        statistiekenUpdate(False, True)
         If CBool(sender.Checked) Then
             controleBedekking = True
             bedekt = True
@@ -693,6 +692,8 @@ Public Class Labyrint
             TShift.Text = ""
             If Me.mededelingen Then Call Bericht.Bericht_Toon("Eens kijken hoe het in elkaar zit...", 1000, 12)
         End If
+        ' Updated after the count, so a click shows the new number at once.
+        statistiekenUpdate(False, True)
         LabTeken.Refresh()
     End Sub
     'Tracks in- en uitschakelen.
