@@ -274,7 +274,8 @@ Public Class Labyrint
             Me.MaximizeBox = False
         End If
         afmetingen()
-        statistiekenBouw()
+        ' Only the layout: the game being played keeps its counters and cover.
+        statistiekenBouw(False)
     End Sub
     ''' <summary>
     ''' Any button that takes focus hands it back to the drawing, so the arrow keys reach the form's
@@ -556,7 +557,7 @@ Public Class Labyrint
         If g < 10 Then Return "0" & CStr(g) Else Return CStr(g)
     End Function
     'Bepalen grootte Statistieken-venster
-    Public Sub statistiekenBouw()
+    Public Sub statistiekenBouw(Optional ByVal nulstellen As Boolean = True)
         Dim eX As Integer = Math.Floor(Statistieken.ClientSize.Width / 2)
         Dim eB As Integer = Statistieken.ClientSize.Width
         ' 20 px top filler and 40 px for the Help row are taken off.
@@ -623,6 +624,7 @@ Public Class Labyrint
         TAchtergrond.Height = TAchtergrond.Width
         TAchtergrond.Location = New Point(eB - TAchtergrond.Width, eH - TAchtergrond.Height + 40)
 
+        If Not nulstellen Then Exit Sub
         'Klok nulstellen en agenda opmaken.
         tijdMin = 0
         tijdSec = 0

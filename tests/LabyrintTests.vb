@@ -122,6 +122,11 @@ Public Class LabyrintTests
         Assert.True(Vakken(0, 0).oplO Or Vakken(0, 0).oplZ)
         Druk(pad(0))
         Assert.Equal(New Point(0, 0), Positie)
+        ' A size change, such as restoring the window, lays the panel out again and keeps the game.
+        Roep(Spel, "OnSizeChanged", EventArgs.Empty)
+        Assert.Equal(CStr(pad.Count), Spel.TStappen.Text)
+        Assert.Equal(Huis, Kleur(19, 19))
+        Assert.All({Spel.UNoord, Spel.UOost, Spel.UZuid, Spel.UWest}, Sub(k) Assert.Equal(0, CInt(k.Tag)))
     End Sub
 
     <Fact>
