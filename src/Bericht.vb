@@ -20,8 +20,10 @@ Public Class Bericht
         If Me.Visible Then Timer.Stop()
         tekst = Bericht
         tekstInterval = Tijd
+        If letter IsNot Nothing Then letter.Dispose()
         letter = New Font("Tahoma", FontGrootte, FontStyle.Regular, GraphicsUnit.Point)
         Dim grafiek As Graphics = Me.CreateGraphics
+        If format IsNot Nothing Then format.Dispose()
         format = New StringFormat
         With format
             .Alignment = StringAlignment.Center
@@ -89,7 +91,6 @@ Public Class Bericht
         If teken Then
             With e.Graphics
                 .DrawString(tekst, letter, Brushes.White, CInt(10 + Math.Floor(grootte.Width / 2)), 10, format)
-                .Dispose()
             End With
         End If
     End Sub
@@ -111,6 +112,8 @@ Public Class Bericht
             If fadeFactor < 0 Then
                 Timer.Stop()
                 teken = False
+                letter.Dispose()
+                format.Dispose()
                 Me.Close()
                 Labyrint.Focus()
             ElseIf fadeFactor > maxOpacity Then
