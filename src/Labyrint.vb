@@ -155,11 +155,14 @@ Public Class Labyrint
             bitVorm.MakeTransparent(Color.Red)
             gVorm.Dispose()
             tekening.DrawImage(bitVorm, fac * (posX - zicht), fac * (posY - zicht))
+            bitVorm.Dispose()
         End If
 
         VakGrafica.Render()
         VakGrafica.Dispose()
         DBuf.Dispose()
+        muurPen.Dispose()
+        trackPen.Dispose()
 
     End Sub
 
