@@ -134,14 +134,14 @@ Public Class Opties
     End Function
 
     Public Sub factor_veranderd()
-        ' hoogte is the width beside Statistieken and sets the column count. Example: width 800,
+        ' breedte is the width beside Statistieken and sets the column count. Example: width 800,
         ' Statistieken 200 and factor 25 give 600 / 25 - 1 = 23 columns and a slider maximum of
         ' 24.
-        Dim hoogte As Integer = Labyrint.ClientRectangle.Width - Labyrint.Statistieken.Width
-        Dim breedte As Integer = Labyrint.ClientRectangle.Height
+        Dim breedte As Integer = Labyrint.ClientRectangle.Width - Labyrint.Statistieken.Width
+        Dim hoogte As Integer = Labyrint.ClientRectangle.Height
 
-        Dim aantalKolommen As Integer = Math.Floor(hoogte / UFactor.Value) - 1
-        Dim aantalRijen As Integer = Math.Floor(breedte / UFactor.Value) - 1
+        Dim aantalKolommen As Integer = Math.Floor(breedte / UFactor.Value) - 1
+        Dim aantalRijen As Integer = Math.Floor(hoogte / UFactor.Value) - 1
 
         If (aantalKolommen < 5 Or aantalRijen < 5) And Not (UFactor.Value = UFactor.Minimum) Then
             afmetingenOpslaan = False
