@@ -292,10 +292,10 @@ Public Class Labyrint
     Public Sub nieuwLab(Optional ByVal vraag As Boolean = True)
         If vraag Then
             Dim Antwoord As MsgBoxResult
-            ' DialogResult.No and MsgBoxResult.No share the value 7, so the cast compares
+            ' DialogResult.No and MsgBoxResult.No share the value 7, so the answer compares
             ' correctly.
-            Antwoord = CType(MessageBox.Show("Weet u zeker dat u een nieuw labyrint wil tekenen?" & vbNewLine & _
-                                         "Het huidige zal niet opgeslagen worden.", "Nieuw labyrint...", MessageBoxButtons.YesNo, MessageBoxIcon.Question), MsgBoxResult)
+            Antwoord = MessageBox.Show("Weet u zeker dat u een nieuw labyrint wil tekenen?" & vbNewLine & _
+                                         "Het huidige zal niet opgeslagen worden.", "Nieuw labyrint...", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If Antwoord = MsgBoxResult.No Then Exit Sub
         End If
 
@@ -683,7 +683,7 @@ Public Class Labyrint
 
     'Bedekking in- en uitschakelen.
     Private Sub UBedekking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UBedekking.Click
-        If CBool(sender.Checked) Then
+        If sender.Checked Then
             controleBedekking = True
             bedekt = True
             sender.Text = "Bedekking aan"
@@ -703,7 +703,7 @@ Public Class Labyrint
     End Sub
     'Tracks in- en uitschakelen.
     Private Sub UTracks_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UTracks.CheckStateChanged
-        If CBool(sender.Checked) Then
+        If sender.Checked Then
             sender.Text = "Tracks aan"
         Else
             sender.Text = "Tracks uit"
@@ -736,7 +736,7 @@ Public Class Labyrint
     Private Sub pijlen(Optional ByVal oplossen As Boolean = False)
         ' Tag 1 marks an arrow as usable, which the hover handler checks. With oplossen all four
         ' are disabled.
-        Dim L As labVak = CType(vakkenMaster(posX, posY), labVak)
+        Dim L As labVak = vakkenMaster(posX, posY)
         If L.muurN Or oplossen Then
             UNoord.BackgroundImage = My.Resources.pijl_n_niet
             UNoord.Cursor = Cursors.Default

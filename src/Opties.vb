@@ -24,23 +24,19 @@ Public Class Opties
         Else
             URijen.Value = URijen.Maximum
         End If
-        Dim groteTemp As Integer = My.Settings.grootte
-        If groteTemp = 2 Then
+        If My.Settings.grootte = 2 Then
             U5x5.Checked = True
         Else
             U3x3.Checked = True
         End If
-        Dim vormTemp As Integer = My.Settings.vorm_cirkel
-        If vormTemp = True Then
+        If My.Settings.vorm_cirkel Then
             UCirkel.Checked = True
         Else
             UVierkant.Checked = True
         End If
-        Dim cursorString As String = My.Settings.cursor
         ' The stored name must match a radio button directly inside UCursor; First throws when
         ' nothing matches.
-        Dim controle As Control = UCursor.Controls.Find(cursorString, False).First()
-        Dim cursorTemp As RadioButton = CType(controle, RadioButton)
+        Dim cursorTemp As RadioButton = UCursor.Controls.Find(My.Settings.cursor, False).First()
         cursorTemp.Checked = True
         If My.Settings.mededelingen = True Then
             UMededelingen.Checked = True
@@ -93,16 +89,14 @@ Public Class Opties
         End If
 
         'grootte opslaan
-        Dim grootteTemp As String = gekozenRadio(UGrootte)
-        If grootteTemp = "U5x5" Then
+        If gekozenRadio(UGrootte) = "U5x5" Then
             My.Settings.grootte = 2
         Else
             My.Settings.grootte = 1
         End If
 
         'vorm opslaan
-        Dim vormTemp As String = gekozenRadio(UVorm)
-        If vormTemp = "UVierkant" Then
+        If gekozenRadio(UVorm) = "UVierkant" Then
             My.Settings.vorm_cirkel = False
         Else
             My.Settings.vorm_cirkel = True
