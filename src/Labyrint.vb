@@ -76,7 +76,6 @@ Public Class Labyrint
         Dim KleurAchtergrondLab As Color = Color.Black
         Dim KleurBaan As Brush = Brushes.LightGray
         Dim muurPen As New Pen(Color.Black, 2)
-        Dim trackPen As New Pen(Color.Red, 2)
         tekening.Clear(KleurAchtergrondLab)
 
         'Te tekenen vakken bepalen en/of geheel labyrint tekenen.
@@ -162,7 +161,6 @@ Public Class Labyrint
         VakGrafica.Dispose()
         DBuf.Dispose()
         muurPen.Dispose()
-        trackPen.Dispose()
 
     End Sub
 
@@ -284,7 +282,7 @@ Public Class Labyrint
     ''' Any button that takes focus hands it back to the drawing, so the arrow keys reach the form's
     ''' KeyDown instead of moving focus between buttons.
     ''' </summary>
-    Private Sub Knoppen_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles UTracks.GotFocus, UOpties.GotFocus, UOplossen.GotFocus, UOplossen.GotFocus, UNieuw.GotFocus, UWest.GotFocus, UZuid.GotFocus, UOost.GotFocus, UNoord.GotFocus
+    Private Sub Knoppen_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles UTracks.GotFocus, UOpties.GotFocus, UOplossen.GotFocus, UNieuw.GotFocus, UWest.GotFocus, UZuid.GotFocus, UOost.GotFocus, UNoord.GotFocus
         LabTeken.Focus()
     End Sub
 
